@@ -347,6 +347,7 @@ Public Class Form1
 
         s = s.Replace("taa", "ᑖ")
 
+        s = s.Replace("dii", "ᑏ")
         s = s.Replace("dee", "ᑏ")
 
         s = s.Replace("duu", "ᑑ")
