@@ -67,8 +67,11 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub AboutHidesTheMainFormUntilTheSplashIsClicked()
-        Dim main = NotePad4.My.MyProject.Forms.Form1
+    Public Sub StartFormHidesOnAboutUntilTheSplashIsClicked()
+        Dim app As New NotePad4.My.MyApplication()
+        GetType(NotePad4.My.MyApplication).GetMethod("OnCreateMainForm", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
+            .Invoke(app, Nothing)
+        Dim main = CType(app.ApplicationContext.MainForm, Form1)
         main.Show()
         main.RichTextBox1.Text = "kept"
         main.NotePad4ToolStripMenuItem.PerformClick()
