@@ -203,7 +203,7 @@ Partial Class Form1
         '
         Me.SyllabicsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UndoToolStripMenuItem1, Me.RedoToolStripMenuItem1, Me.ToolStripSeparator4, Me.SelectAllToolStripMenuItem1, Me.CopyToolStripMenuItem1, Me.CutToolStripMenuItem1, Me.PasteToolStripMenuItem1, Me.ToolStripSeparator5, Me.FontToolStripMenuItem1})
         Me.SyllabicsToolStripMenuItem.Name = "SyllabicsToolStripMenuItem"
-        Me.SyllabicsToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Z), System.Windows.Forms.Keys)
+        Me.SyllabicsToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.None
         Me.SyllabicsToolStripMenuItem.Size = New System.Drawing.Size(64, 20)
         Me.SyllabicsToolStripMenuItem.Text = "Syllabics"
         '

@@ -12,6 +12,10 @@ Public Class Form1
         s = s.Replace("ᙴ", "nnguu")
         s = s.Replace("ᙶ", "nngaa")
 
+        s = s.Replace("ᙱ", "nngi")
+        s = s.Replace("ᙳ", "nngu")
+        s = s.Replace("ᙵ", "nnga")
+
         s = s.Replace("ᖐ", "ngii")
         s = s.Replace("ᖒ", "nguu")
         s = s.Replace("ᖔ", "ngaa")
@@ -164,6 +168,7 @@ Public Class Form1
 
         s = s.Replace("ᖦ", "ql")
 
+        s = s.Replace("ᐁ", "ai")
         s = s.Replace("ᐃ", "i")
         s = s.Replace("ᐅ", "u")
         s = s.Replace("ᐊ", "a")
@@ -195,6 +200,17 @@ Public Class Form1
     ''' </summary>
     Private Function InuktitutToInuinnaqtun(ByVal s As String) As String
         ' =====Double Characters Uppercase=====
+        ' A capital consonant before a long vowel ("Kii", "KII") is lowered first, so that the
+        ' lowercase patterns below take it before the bare "ii" line does. "Ng" and "Ql" are lowered
+        ' too, so that "Nga" meets "nga" before "ga" takes its g.
+        For Each c As Char In "PBTDKGMNSLJYRVFQ"
+            For Each v As String In {"ii", "ee", "uu", "oo", "aa"}
+                s = s.Replace(c & v, Char.ToLower(c) & v).Replace(c & v.ToUpper(), Char.ToLower(c) & v)
+            Next
+        Next
+        s = s.Replace("Ng", "ng")
+        s = s.Replace("Ql", "ql")
+
         s = s.Replace("nngii", "ᙲ")
         s = s.Replace("nngee", "ᙲ")
 
@@ -829,13 +845,13 @@ Public Class Form1
         Return s
     End Function
     ''' <summary>
-    ''' Each keystroke in the Roman pane reconverts its whole text and replaces the whole syllabic
-    ''' pane. Anything typed directly in RichTextBox2 is therefore overwritten. Setting Text from
-    ''' code does not raise KeyPress, so the two handlers never trigger each other. Each key runs
-    ''' several hundred Replace passes over the full text, so the time taken grows with the text
-    ''' length.
+    ''' Each keystroke in the Roman pane, once its key is up and its character is in, reconverts its
+    ''' whole text and replaces the whole syllabic pane. Anything typed directly in RichTextBox2 is
+    ''' therefore overwritten. Setting Text from code does not raise KeyUp, so the two handlers never
+    ''' trigger each other. Each key runs several hundred Replace passes over the full text, so the
+    ''' time taken grows with the text length.
     ''' </summary>
-    Private Sub RichTextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RichTextBox1.KeyPress
+    Private Sub RichTextBox1_KeyUp(sender As Object, e As KeyEventArgs) Handles RichTextBox1.KeyUp
         Dim RawText As String = RichTextBox1.Text
         RichTextBox2.Text = InuktitutToInuinnaqtun(RawText)
     End Sub
@@ -844,7 +860,7 @@ Public Class Form1
     ''' Mirror of the Roman-pane handler: the syllabic pane drives RichTextBox1 through the reverse
     ''' chain and overwrites it in full.
     ''' </summary>
-    Private Sub RichTextBox2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RichTextBox2.KeyPress
+    Private Sub RichTextBox2_KeyUp(sender As Object, e As KeyEventArgs) Handles RichTextBox2.KeyUp
         Dim RawTextBox2 As String = RichTextBox2.Text
         RichTextBox1.Text = InuinnaqtunToInuktitut(RawTextBox2)
     End Sub
@@ -878,8 +894,9 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Writes RichText format. Any exception from the dialog or from SaveFile is caught and
-    ''' ignored, so a failed save ends without a message.
+    ''' Writes RichText format: the Roman pane to the chosen file, and the syllabic pane beside it
+    ''' under the same name with the extension .syllabics. Any exception from the dialog or from
+    ''' SaveFile is shown in a message box.
     ''' </summary>
     Private Sub SaveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
         Try
@@ -888,16 +905,17 @@ Public Class Form1
             sav.Filter = "Roman Orthography (*.roman)|*.roman"
             If sav.ShowDialog = Windows.Forms.DialogResult.OK Then
                 RichTextBox1.SaveFile(sav.FileName, RichTextBoxStreamType.RichText)
-                RichTextBox2.SaveFile(sav.FileName, RichTextBoxStreamType.RichText)
+                RichTextBox2.SaveFile(IO.Path.ChangeExtension(sav.FileName, "syllabics"), RichTextBoxStreamType.RichText)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
     ''' <summary>
-    ''' LoadFile with no stream type expects RTF, the format Save writes. A file that cannot be read
-    ''' raises an exception, which is caught and ignored here.
+    ''' LoadFile with no stream type expects RTF, the format Save writes; the syllabic pane is read
+    ''' from the .syllabics file that Save writes beside the chosen one. A file that cannot be read
+    ''' raises an exception, which is shown in a message box.
     ''' </summary>
     Private Sub OpenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenToolStripMenuItem.Click
         Try
@@ -906,10 +924,10 @@ Public Class Form1
             op.Filter = "Roman Orthography (*. roman)|*.roman"
             If (op.ShowDialog = Windows.Forms.DialogResult.OK) Then
                 RichTextBox1.LoadFile(op.FileName)
-                RichTextBox2.LoadFile(op.FileName)
+                RichTextBox2.LoadFile(IO.Path.ChangeExtension(op.FileName, "syllabics"))
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

@@ -4,15 +4,13 @@ Public Class Form1Tests
             .Invoke(target, New Object() {args})
     End Sub
 
-    Private Shared Sub KeyPressIn(pane As RichTextBox)
-        Raise(pane, "OnKeyPress", New KeyPressEventArgs(" "c))
-    End Sub
-
-    ' A conversion as the program makes it: text in one pane, a key press there, the other pane read.
+    ' A conversion as the program makes it: a key typed in one pane, whose KeyPress comes before the
+    ' text is in and whose KeyUp comes after, then the other pane read.
     Private Shared Function Converted(text As String, typedIn As Func(Of Form1, RichTextBox), shownIn As Func(Of Form1, RichTextBox)) As String
         Using form As New Form1
+            Raise(typedIn(form), "OnKeyPress", New KeyPressEventArgs(" "c))
             typedIn(form).Text = text
-            KeyPressIn(typedIn(form))
+            Raise(typedIn(form), "OnKeyUp", New KeyEventArgs(Keys.Space))
             Return shownIn(form).Text
         End Using
     End Function
@@ -26,13 +24,14 @@ Public Class Form1Tests
     End Function
 
     <Fact>
-    Public Sub RomanPaneKeyPressWritesSyllabics()
+    Public Sub RomanPaneKeystrokeWritesSyllabics()
         Assert.Equal("ᐅᖃᖅᑐᖓ", ToSyllabics("uqaqtunga"))
     End Sub
 
     <Fact>
-    Public Sub SyllabicPaneKeyPressWritesRoman()
+    Public Sub SyllabicPaneKeystrokeWritesRoman()
         Assert.Equal("uqaqtunga", ToRoman("ᐅᖃᖅᑐᖓ"))
+        Assert.Equal("nngi ai", ToRoman("ᙱ ᐁ"))
     End Sub
 
     Private Shared Sub EditingMenuActsOnItsPane(pane As RichTextBox, other As RichTextBox, menu As ToolStripMenuItem)
@@ -95,48 +94,67 @@ Public Class Form1Tests
         Assert.True(form.IsDisposed)
     End Sub
 
-    ' Answers the dialog that the next menu click opens: the answer goes into the box that has the
-    ' focus (the file name, or the font style) and is picked in any list that holds it, then the
-    ' dialog's accept button is clicked.
-    Private Shared Sub AnswerNextDialog(answer As String)
+    ' Answers the windows that the next menu click opens, one a tick: the answer goes into the box
+    ' that has the focus (the file name, or the font style) and is picked in any list that holds it,
+    ' then the window's accept button is clicked. The timer stops once each answer is given.
+    Private Shared Function AnswerNextDialogs(ParamArray answers As String()) As Timer
+        Dim given = 0
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick, Sub()
-                                   timer.Stop()
                                    Dim dialog = Application.OpenForms(Application.OpenForms.Count - 1)
-                                   dialog.ActiveControl.Text = answer
+                                   dialog.ActiveControl.Text = answers(given)
                                    For Each list In dialog.Controls.OfType(Of ListBox)()
-                                       list.Text = answer
+                                       list.Text = answers(given)
                                    Next
+                                   given += 1
+                                   If given = answers.Length Then timer.Stop()
                                    CType(dialog.AcceptButton, Button).PerformClick()
                                End Sub
         timer.Start()
-    End Sub
+        Return timer
+    End Function
+
+    Private Shared Function TextOfRichTextFile(path As String) As String
+        Using box As New RichTextBox
+            box.LoadFile(path)
+            Return box.Text.TrimEnd()
+        End Using
+    End Function
 
     <Fact>
-    Public Sub SaveWritesRichText()
+    Public Sub SaveWritesEachPaneToItsOwnFileAndShowsAFailure()
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "notepad4-save.roman")
         IO.File.Delete(path)
         Using form As New Form1
             form.Show()
             form.RichTextBox1.Text = "inuk"
-            AnswerNextDialog(path)
+            form.RichTextBox2.Text = "nuna"
+            AnswerNextDialogs(path)
             form.SaveToolStripMenuItem.PerformClick()
+            Dim timer = AnswerNextDialogs("/proc/notepad4.roman", "")
+            form.SaveToolStripMenuItem.PerformClick()
+            Dim messageShown = Not timer.Enabled
+            timer.Stop()
+            Assert.True(messageShown)
         End Using
         Assert.StartsWith("{\rtf", IO.File.ReadAllText(path))
+        Assert.Equal("inuk", TextOfRichTextFile(path))
+        Assert.Equal("nuna", TextOfRichTextFile(IO.Path.ChangeExtension(path, "syllabics")))
     End Sub
 
     <Fact>
-    Public Sub OpenLoadsRichTextIntoBothPanes()
+    Public Sub OpenLoadsEachPaneFromItsOwnFile()
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "notepad4-open.roman")
         Using source As New RichTextBox With {.Text = "nuna"}
             source.SaveFile(path)
         End Using
+        IO.File.WriteAllText(IO.Path.ChangeExtension(path, "syllabics"), "{\rtf1\ansi \u5316?\u5319?}")
         Using form As New Form1
             form.Show()
-            AnswerNextDialog(path)
+            AnswerNextDialogs(path)
             form.OpenToolStripMenuItem.PerformClick()
             Assert.Equal("nuna", form.RichTextBox1.Text)
-            Assert.Equal("nuna", form.RichTextBox2.Text)
+            Assert.Equal("ᓄᓇ", form.RichTextBox2.Text)
         End Using
     End Sub
 
@@ -147,12 +165,12 @@ Public Class Form1Tests
             form.RichTextBox1.Text = "inuk"
             form.RichTextBox2.Text = "ᐃᓄᒃ"
             form.RichTextBox1.SelectAll()
-            AnswerNextDialog("Bold")
+            AnswerNextDialogs("Bold")
             form.FontToolStripMenuItem.PerformClick()
             Assert.True(form.RichTextBox1.SelectionFont.Bold)
             Assert.False(form.RichTextBox2.SelectionFont.Bold)
             form.RichTextBox2.SelectAll()
-            AnswerNextDialog("Bold")
+            AnswerNextDialogs("Bold")
             form.FontToolStripMenuItem1.PerformClick()
             Assert.True(form.RichTextBox2.SelectionFont.Bold)
         End Using
@@ -177,6 +195,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub TitleCaseAndAllCapsBlocksConvertCapitals()
         Assert.Equal("ᐁ ᐸ ᑯ ᐁ", ToSyllabics("Ai Pa KU AI"))
+        Assert.Equal("ᑮ ᑮ", ToSyllabics("Kii KII"))
     End Sub
 
     <Fact>
