@@ -6,7 +6,7 @@ Public Class Form1
     ''' string, the first one takes every match. An empty string comes back empty, and Nothing
     ''' throws on the first Replace.
     ''' </summary>
-    Private Function InuinnaqtunToInuktitut(ByVal s As String) As String
+    Private Function SyllabicsToRoman(ByVal s As String) As String
         ' =====Double Characters=====
         s = s.Replace("ᙲ", "nngii")
         s = s.Replace("ᙴ", "nnguu")
@@ -198,7 +198,7 @@ Public Class Form1
     ''' u, f into v, d into t and b into p. Each syllabic output contains no Latin letter, so each
     ''' input letter is converted only once.
     ''' </summary>
-    Private Function InuktitutToInuinnaqtun(ByVal s As String) As String
+    Private Function RomanToSyllabics(ByVal s As String) As String
         ' =====Double Characters Uppercase=====
         ' A capital consonant before a long vowel ("Kii", "KII") is lowered first, so that the
         ' lowercase patterns below take it before the bare "ii" line does. "Ng" and "Ql" are lowered
@@ -853,7 +853,7 @@ Public Class Form1
     ''' </summary>
     Private Sub RichTextBox1_KeyUp(sender As Object, e As KeyEventArgs) Handles RichTextBox1.KeyUp
         Dim RawText As String = RichTextBox1.Text
-        RichTextBox2.Text = InuktitutToInuinnaqtun(RawText)
+        RichTextBox2.Text = RomanToSyllabics(RawText)
     End Sub
 
     ''' <summary>
@@ -862,7 +862,7 @@ Public Class Form1
     ''' </summary>
     Private Sub RichTextBox2_KeyUp(sender As Object, e As KeyEventArgs) Handles RichTextBox2.KeyUp
         Dim RawTextBox2 As String = RichTextBox2.Text
-        RichTextBox1.Text = InuinnaqtunToInuktitut(RawTextBox2)
+        RichTextBox1.Text = SyllabicsToRoman(RawTextBox2)
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
