@@ -852,8 +852,7 @@ Public Class Form1
     ''' time taken grows with the text length.
     ''' </summary>
     Private Sub RichTextBox1_KeyUp(sender As Object, e As KeyEventArgs) Handles RichTextBox1.KeyUp
-        Dim RawText As String = RichTextBox1.Text
-        RichTextBox2.Text = RomanToSyllabics(RawText)
+        RichTextBox2.Text = RomanToSyllabics(RichTextBox1.Text)
     End Sub
 
     ''' <summary>
@@ -861,8 +860,7 @@ Public Class Form1
     ''' chain and overwrites it in full.
     ''' </summary>
     Private Sub RichTextBox2_KeyUp(sender As Object, e As KeyEventArgs) Handles RichTextBox2.KeyUp
-        Dim RawTextBox2 As String = RichTextBox2.Text
-        RichTextBox1.Text = SyllabicsToRoman(RawTextBox2)
+        RichTextBox1.Text = SyllabicsToRoman(RichTextBox2.Text)
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
